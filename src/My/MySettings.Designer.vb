@@ -44,4 +44,12 @@ Namespace My
             End Get
         End Property
     End Class
+
+    Friend Module MySettingsProperty
+        Friend ReadOnly Property Settings() As MySettings
+            Get
+                Return MySettings.Default
+            End Get
+        End Property
+    End Module
 End Namespace
