@@ -35,10 +35,11 @@ Public Class Form1
                 ' characters unless a longer word appears.
                 Longest = 8                 'For report display formatting, (Lowest word lengh = 8 for Incorrect)
                 Dim fileText As String = My.Computer.FileSystem.ReadAllText(fileName)
+                ReDim Words(50)                                     'Give back the room an earlier, shorter list left
 
-                ' Only the CR of CrLf acts as separator. Trim then strips the LF left at the start
-                ' of each following line.
-                For Each word In fileText.Split(ControlChars.CrLf)
+                ' CR and LF each act as separator, so CrLf and Lf files both give one word per line;
+                ' the empty piece between CR and LF is skipped as a blank line.
+                For Each word In fileText.Split(ControlChars.CrLf.ToCharArray())
                     If LCase(word).Trim().ToString().Length > 0 Then
                         Words.SetValue(LCase(word).Trim(), i)       'Must specificy the exact item/index in the array to create a 1D array
                         If Words.GetValue(i).ToString().Length > Longest Then
