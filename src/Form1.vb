@@ -104,8 +104,9 @@ Public Class Form1
             WordCorrect(CurrentWord) = WordCorrect(CurrentWord) + 1 'Increment correct counter for this word
             MsgBox("Correct")
             rnd = Rand(0, Words.Length - 1)                         'Randomly select next word to speak
-            ' The length guard keeps this loop from spinning forever when only one word is loaded.
-            Do While Words.Length > 1 AndAlso Words.GetValue(rnd) = CurrentWord
+            ' Counting distinct words keeps this loop from spinning forever when only one word is
+            ' loaded, even one repeated on several lines.
+            Do While WordCorrect.Count > 1 AndAlso Words.GetValue(rnd) = CurrentWord
                 rnd = Rand(0, Words.Length - 1)
             Loop
             CurrentWord = Words.GetValue(rnd)

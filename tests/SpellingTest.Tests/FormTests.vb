@@ -155,7 +155,7 @@ Public Class FormTests
         Assert.Equal(word, CurrentWord)
         Assert.Equal(word, LastSpoken())
 
-        Open("solo")
+        Open("solo" & vbCrLf & "Solo")
         Assert.Equal({"Correct"}, Spell("solo", AddressOf PressEnter))
         Assert.Equal("solo", CurrentWord)
     End Sub
