@@ -78,6 +78,10 @@ Public Class Form1
                 sp.Speak(CurrentWord)
 
             Catch ex As Exception
+                ' The old list is gone by now, so nothing can be spoken or checked until another loads.
+                Button_Done.Enabled = False
+                Button_Speak.Enabled = False
+                TextBox1.Enabled = False
                 MsgBox("Error opening file: " & vbCrLf & ex.Message)
 
             End Try

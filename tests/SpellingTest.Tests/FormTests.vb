@@ -121,11 +121,12 @@ Public Class FormTests
     <Fact>
     Public Sub Open_ReportsMissingAndUnloadableFilesAndLoadsLaterLongerAndLfLists()
         Assert.Equal({"Error reading file: week1.txt"}, Open(Nothing))
-        Assert.StartsWith("Error opening file: ", Open(vbCrLf & " " & vbCrLf).Single())
         Assert.Empty(Open("one" & vbLf & "two" & vbLf))
         Assert.Equal({"one", "two"}, Words)
         Assert.Empty(Open("a" & vbLf & "b" & vbLf & "c" & vbLf & "d" & vbLf & "e"))
         Assert.Equal({"a", "b", "c", "d", "e"}, Words)
+        Assert.StartsWith("Error opening file: ", Open(vbCrLf & " " & vbCrLf).Single())
+        Assert.False(Main.Button_Speak.Enabled OrElse Main.TextBox1.Enabled OrElse Main.Button_Done.Enabled)
     End Sub
 
     <Fact>
