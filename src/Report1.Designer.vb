@@ -34,6 +34,7 @@ Partial Class Report1
         Me.TextBoxReport.Location = New System.Drawing.Point(0, 0)
         Me.TextBoxReport.Multiline = True
         Me.TextBoxReport.Name = "TextBoxReport"
+        Me.TextBoxReport.ReadOnly = True
         Me.TextBoxReport.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
         Me.TextBoxReport.Size = New System.Drawing.Size(292, 266)
         Me.TextBoxReport.TabIndex = 1
@@ -44,7 +45,7 @@ Partial Class Report1
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(292, 266)
         Me.Controls.Add(Me.TextBoxReport)
-        Me.Enabled = False
+        Me.Enabled = True
         Me.Name = "Report1"
         Me.Text = "Report"
         Me.ResumeLayout(False)

@@ -67,13 +67,14 @@ Public Class FormTests
         GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Main.TextBox1, {New KeyEventArgs(Keys.Enter)})
     End Sub
 
-    ' Report1 is a disabled form, which Close leaves open: disposing it lets the next View > Report
-    ' make a new one.
+    ' The report can be scrolled but not edited, and closing it lets the next View > Report make a
+    ' new one.
     Private Function Report() As String
         Main.ReportToolStripMenuItem1.PerformClick()
         Dim shown = Application.OpenForms.OfType(Of Report1)().Single()
+        Assert.True(shown.TextBoxReport.Enabled AndAlso shown.TextBoxReport.ReadOnly)
         Report = shown.TextBoxReport.Text
-        shown.Dispose()
+        shown.Close()
     End Function
 
     <Fact>
