@@ -11,7 +11,7 @@ Public Class Add1
                 ' Closes only after a successful write, so a failed save keeps the typed words.
                 Me.Close()
             Catch ex As Exception
-
+                MsgBox("Error saving file: " & vbCrLf & ex.Message)
             End Try
         End If
     End Sub
