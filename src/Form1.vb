@@ -40,7 +40,7 @@ Public Class Form1
                 ' CR and LF each act as separator, so CrLf and Lf files both give one word per line;
                 ' the empty piece between CR and LF is skipped as a blank line.
                 For Each word In fileText.Split(ControlChars.CrLf.ToCharArray())
-                    If LCase(word).Trim().ToString().Length > 0 Then
+                    If LCase(word).Trim().Length > 0 Then
                         Words.SetValue(LCase(word).Trim(), i)       'Must specificy the exact item/index in the array to create a 1D array
                         If Words.GetValue(i).ToString().Length > Longest Then
                             Longest = Words.GetValue(i).ToString().Length
