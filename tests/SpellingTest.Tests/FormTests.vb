@@ -70,7 +70,7 @@ Public Class FormTests
     ' The report can be scrolled but not edited, and closing it lets the next View > Report make a
     ' new one.
     Private Function Report() As String
-        Main.ReportToolStripMenuItem1.PerformClick()
+        Main.ReportToolStripMenuItem.PerformClick()
         Dim shown = Application.OpenForms.OfType(Of Report1)().Single()
         Assert.True(shown.TextBoxReport.Enabled AndAlso shown.TextBoxReport.ReadOnly)
         Report = shown.TextBoxReport.Text
@@ -180,7 +180,7 @@ Public Class FormTests
 
     <Fact>
     Public Sub About_ShowsTheProgramsNameAndVersionAndOkClosesIt()
-        Main.AboutToolStripMenuItem1.PerformClick()
+        Main.AboutToolStripMenuItem.PerformClick()
         Dim about = Application.OpenForms.OfType(Of AboutBox1)().Single()
         Dim info = SpellingTest.My.MyProject.Application.Info
         Assert.Equal(info.ProductName, about.LabelProductName.Text)
